@@ -45,6 +45,7 @@ Public Class Form1
 
   Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
     oziTarget.Main.hsh.Remove("MapLink")
+    My.Settings.location = Me.Location
     '---Save settings---
     My.Settings.Save()
   End Sub
@@ -106,7 +107,7 @@ Public Class Form1
     My.Settings.Save()
   End Sub
 
-  Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs)
+  Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
     If File.Exists(Application.StartupPath.ToString + "\Extensions\GoogleMaps Readme.txt") Then
       Call Process.Start("notepad.exe", Application.StartupPath.ToString + "\Extensions\GoogleMaps Readme.txt")
     Else
