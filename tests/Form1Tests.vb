@@ -171,7 +171,7 @@ Public Class Form1Tests
     Dim boxes As Integer = 0
     Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
     AddHandler closer.Tick, Sub()
-                              For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                              For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) TypeOf f IsNot MapLink.Form1).ToList()
                                 boxes += 1
                                 box.Close()
                               Next
