@@ -1,7 +1,6 @@
 ' Each job of the window, through Form1 opened as the host opens it, on the host's stand-in map.
 ' One class: the stand-in's module state is shared, so these tests do not run in parallel.
 Imports System.Globalization
-
 Imports System.Threading
 Imports oziTarget
 
