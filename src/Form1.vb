@@ -18,7 +18,7 @@ Public Class Form1
     ' separator or the "lat,lon" query would carry extra commas.
     Thread.CurrentThread.CurrentCulture = New CultureInfo("En", True)              ' to swap to anglic numbers
 
-    Me.Location = New System.Drawing.Point(CType(oziTarget.Maths.reposition(My.Settings.location), System.Drawing.Size))
+    Me.Location = oziTarget.Maths.reposition(My.Settings.location)
 
     ' A saved position off the left or right of the window is centred horizontally instead.
     If Location.X < 0 Or Me.Location.X > oziTarget.Main.winW - Me.Width Then
