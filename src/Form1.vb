@@ -50,7 +50,7 @@ Public Class Form1
     My.Settings.Save()
   End Sub
 
-  Private Sub Button5_Click(sender As Object, e As EventArgs) Handles ClearWptBtn.Click
+  Private Sub ClearWptBtn_Click(sender As Object, e As EventArgs) Handles ClearWptBtn.Click
     If oziTarget.Main.OEfound Then
       Try
         Dim i As Integer = 0
@@ -87,7 +87,7 @@ Public Class Form1
     '---A good place to put a breakpoint - pointless otherwise---
   End Sub
 
-  Private Sub Button6_Click(sender As Object, e As EventArgs) Handles SettingsBtn.Click
+  Private Sub SettingsBtn_Click(sender As Object, e As EventArgs) Handles SettingsBtn.Click
     If Not MapsOption.Visible Then
       MapsOption.Visible = True
       Action.Visible = True
