@@ -36,9 +36,9 @@ Public Class Form1
       oziTarget.Main.hsh.Add("MapLink", "Open")
     End If
 
-    Dim aString As String = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString
-    Me.Text = "Map Link v" + (aString.Substring(0, aString.Length - 2))
-    versionNo = "Version " + (aString.Substring(0, aString.Length - 2))
+    Dim assemblyVersion As String = System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString
+    Me.Text = "Map Link v" + (assemblyVersion.Substring(0, assemblyVersion.Length - 2))
+    versionNo = "Version " + (assemblyVersion.Substring(0, assemblyVersion.Length - 2))
     Notes.Text = versionNo
     checkPP()
   End Sub
