@@ -140,7 +140,7 @@ Public Class Form1
 
   '------------------ Utility Callbacks  ----------------------------
 
-  Public Sub PointCallback(ByVal thisOType As String, ByVal thisX As Integer, ByVal thisY As Integer, ByVal thisLat1 As Double, ByVal thisLon1 As Double, ByRef thisUTMZone As String, ByVal thisEasting As Double, ByVal thisNorthing As Double)
+  Public Sub PointCallback(ByVal thisOType As String, ByVal thisX As Integer, ByVal thisY As Integer, ByVal thisLat As Double, ByVal thisLon As Double, ByRef thisUTMZone As String, ByVal thisEasting As Double, ByVal thisNorthing As Double)
     ' this code does not work if called from the same thread it is created on, i.e. is fine here for this example
 
     Dim lockObj = oziTarget.OziDotNet.MSCDataLock   ' to see if its locked
@@ -149,8 +149,8 @@ Public Class Form1
       zone = thisUTMZone
       oziTarget.OziDotNet.LastX = thisX
       oziTarget.OziDotNet.LastY = thisY
-      lat = thisLat1
-      lon = thisLon1
+      lat = thisLat
+      lon = thisLon
       east = thisEasting
       north = thisNorthing
     End SyncLock
