@@ -108,8 +108,8 @@ Public Class Form1
   End Sub
 
   Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
-    If File.Exists(Application.StartupPath.ToString + "\Extensions\GoogleMaps Readme.txt") Then
-      Call Process.Start("notepad.exe", """" + Application.StartupPath.ToString + "\Extensions\GoogleMaps Readme.txt""")
+    If File.Exists(Application.StartupPath + "\Extensions\GoogleMaps Readme.txt") Then
+      Call Process.Start("notepad.exe", """" + Application.StartupPath + "\Extensions\GoogleMaps Readme.txt""")
     Else
       MsgBox("Sorry, the GoogleMaps Readme.txt file is not available", CType(2097152, MsgBoxStyle), Nothing)
     End If
